@@ -40,7 +40,8 @@ Public Class frmMain
 #Region " SetCreatedSkinsfolder "
 
     ''' <summary>
-    ''' Returns the Created Skins folder under the application directory, ending with "\", and
+    ''' Returns the Created Skins folder under the application directory, ending with the
+    ''' platform's directory separator ("\" on Windows), and
     ''' creates it if absent. The trailing-slash check covers an application directory that already
     ''' ends with "\", such as a drive root.
     ''' </summary>
@@ -48,10 +49,10 @@ Public Class frmMain
 
         SetCreatedSkinsfolder = My.Application.Info.DirectoryPath
 
-        If Strings.Right(SetCreatedSkinsfolder, 1) = "\" Then
-            SetCreatedSkinsfolder = SetCreatedSkinsfolder + "Created Skins\"
+        If Strings.Right(SetCreatedSkinsfolder, 1) = Path.DirectorySeparatorChar Then
+            SetCreatedSkinsfolder = SetCreatedSkinsfolder + "Created Skins" + Path.DirectorySeparatorChar
         Else
-            SetCreatedSkinsfolder = SetCreatedSkinsfolder + "\Created Skins\"
+            SetCreatedSkinsfolder = SetCreatedSkinsfolder + Path.DirectorySeparatorChar + "Created Skins" + Path.DirectorySeparatorChar
         End If
 
         If Not My.Computer.FileSystem.DirectoryExists(SetCreatedSkinsfolder) Then
@@ -251,7 +252,7 @@ Public Class frmMain
         If aSkinOpened Then
             currentSkin.SkinPath = skinOpened.SkinPath
         Else
-            currentSkin.SkinPath = SetCreatedSkinsfolder() + txtEnSkinName.Text + "\"
+            currentSkin.SkinPath = SetCreatedSkinsfolder() + txtEnSkinName.Text + Path.DirectorySeparatorChar
 
             If My.Computer.FileSystem.DirectoryExists(currentSkin.SkinPath) Then
                 msg = "در قسمت پوسته های ساخته شده پوسته ای با نام " + txtEnSkinName.Text + " وجود دارد."
@@ -377,7 +378,11 @@ Public Class frmMain
 
 
         ' This opens the skin folder in the shell so the user can see the saved files.
-        System.Diagnostics.Process.Start(currentSkin.SkinPath)
+        Try
+            System.Diagnostics.Process.Start(currentSkin.SkinPath)
+        Catch ex As Exception
+
+        End Try
 
     End Sub
 
@@ -689,8 +694,8 @@ Public Class frmMain
                     ' body.png and footer.png, the same names btnSaveSkin_Click writes.
                     If skinOpened.hasTitleImage Then
                         Datapath = My.Computer.FileSystem.GetParentPath(OpenFileDialog1.FileName)
-                        If Not (Strings.Right(Datapath, 1) = "\") Then
-                            Datapath = Datapath + "\header.png"
+                        If Not (Strings.Right(Datapath, 1) = Path.DirectorySeparatorChar) Then
+                            Datapath = Datapath + Path.DirectorySeparatorChar + "header.png"
                         Else
                             Datapath = Datapath + "header.png"
                         End If
@@ -706,8 +711,8 @@ Public Class frmMain
 
                     If skinOpened.hasBodyImage Then
                         Datapath = My.Computer.FileSystem.GetParentPath(OpenFileDialog1.FileName)
-                        If Not (Strings.Right(Datapath, 1) = "\") Then
-                            Datapath = Datapath + "\body.png"
+                        If Not (Strings.Right(Datapath, 1) = Path.DirectorySeparatorChar) Then
+                            Datapath = Datapath + Path.DirectorySeparatorChar + "body.png"
                         Else
                             Datapath = Datapath + "body.png"
                         End If
@@ -723,8 +728,8 @@ Public Class frmMain
 
                     If skinOpened.hasFooterImage Then
                         Datapath = My.Computer.FileSystem.GetParentPath(OpenFileDialog1.FileName)
-                        If Not (Strings.Right(Datapath, 1) = "\") Then
-                            Datapath = Datapath + "\footer.png"
+                        If Not (Strings.Right(Datapath, 1) = Path.DirectorySeparatorChar) Then
+                            Datapath = Datapath + Path.DirectorySeparatorChar + "footer.png"
                         Else
                             Datapath = Datapath + "footer.png"
                         End If
@@ -738,9 +743,9 @@ Public Class frmMain
                         panelFooter.BackgroundImage = Nothing
                     End If
 
-                    ' SkinPath always ends with "\" so file names can be appended directly.
+                    ' SkinPath always ends with the directory separator so file names can be appended directly.
                     skinOpened.SkinPath = My.Computer.FileSystem.GetParentPath(OpenFileDialog1.FileName)
-                    skinOpened.SkinPath += IIf(Strings.Right(skinOpened.SkinPath, 1) = "\", "", "\")
+                    skinOpened.SkinPath += IIf(Strings.Right(skinOpened.SkinPath, 1) = Path.DirectorySeparatorChar, "", Path.DirectorySeparatorChar)
 
                     aSkinOpened = True
 
@@ -781,7 +786,11 @@ Public Class frmMain
 #End Region
 #Region " lblBody_click "
     Private Sub lblBody_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBody.Click
-        System.Diagnostics.Process.Start("http://skins.example")
+        Try
+            System.Diagnostics.Process.Start("http://skins.example")
+        Catch ex As Exception
+
+        End Try
     End Sub
 #End Region
 End Class

@@ -1,0 +1,23 @@
+Namespace My.Resources
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("JalaliCalendarSkinCreator.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property select_color() As System.Drawing.Icon
+            Get
+                Return CType(ResourceManager.GetObject("select_color"), System.Drawing.Icon)
+            End Get
+        End Property
+    End Module
+End Namespace
