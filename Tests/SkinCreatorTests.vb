@@ -242,7 +242,10 @@ Public Class SkinCreatorTests
         data(0) = "1.4.3"
         File.WriteAllLines(Path.Combine(otherVersion, "SkinData.jcs"), data)
 
+        LoadImage(Creator.btnLoadTitleImage, Png("title.png", 7))
         OpenSkin(Path.Combine(otherVersion, "SkinData.jcs"))
+        Assert.Equal(7, Creator.panelHeader.BackgroundImage.Width)
+        Creator.btnDeleteTitleImage.PerformClick()
         AssertNewSkin()
 
         OpenSkin(Path.Combine(Images, "SkinData.jcs"))

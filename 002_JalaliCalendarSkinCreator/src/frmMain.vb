@@ -551,31 +551,6 @@ Public Class frmMain
         ' This guards against the file being removed after the dialog closed.
         If Not My.Computer.FileSystem.FileExists(OpenFileDialog1.FileName) Then Exit Sub
 
-        Try
-            panelHeader.BackgroundImage.Dispose()
-        Catch ex As Exception
-
-        End Try
-
-        Try
-            panelBody.BackgroundImage.Dispose()
-        Catch ex As Exception
-
-        End Try
-
-
-        Try
-            panelFooter.BackgroundImage.Dispose()
-        Catch ex As Exception
-
-        End Try
-
-        ' The panels are cleared before parsing, so a failed or rejected load leaves no images in
-        ' the preview.
-        panelHeader.BackgroundImage = Nothing
-        panelBody.BackgroundImage = Nothing
-        panelFooter.BackgroundImage = Nothing
-
         Dim x As Microsoft.VisualBasic.FileIO.TextFieldParser
 
         x = New Microsoft.VisualBasic.FileIO.TextFieldParser(OpenFileDialog1.FileName)
@@ -596,9 +571,33 @@ Public Class frmMain
                 currentRow = x.ReadFields()
                 skinOpened.VersionNumber = currentRow(0)
                 ' Only a file whose first line equals this build's Major.Minor.Build is loaded.
-                ' Any other version leaves the form unchanged, except that the preview images have
-                ' already been cleared above.
+                ' Any other version leaves the form unchanged.
                 If currentRow(0) = My.Application.Info.Version.Major.ToString() + "." + My.Application.Info.Version.Minor.ToString() + "." + My.Application.Info.Version.Build.ToString() Then
+                    Try
+                        panelHeader.BackgroundImage.Dispose()
+                    Catch ex As Exception
+
+                    End Try
+
+                    Try
+                        panelBody.BackgroundImage.Dispose()
+                    Catch ex As Exception
+
+                    End Try
+
+
+                    Try
+                        panelFooter.BackgroundImage.Dispose()
+                    Catch ex As Exception
+
+                    End Try
+
+                    ' The panels are cleared only once the version is accepted, so a file of another
+                    ' version leaves the preview images as they were.
+                    panelHeader.BackgroundImage = Nothing
+                    panelBody.BackgroundImage = Nothing
+                    panelFooter.BackgroundImage = Nothing
+
                     currentRow = x.ReadFields()
                     txtFarsiSkinName.Text = currentRow(0)
                     skinOpened.FaName = currentRow(0)
@@ -622,8 +621,8 @@ Public Class frmMain
 
                     SplitedValues = Split(currentRow(0), ",")
                     ' The split strings are converted to numbers implicitly. A part outside 0 to
-                    ' 255, a non-number or fewer than four parts throws. The error is caught below
-                    ' and the load stops, with the fields read so far already shown.
+                    ' 255, a non-number or fewer than four parts throws. The error is caught below,
+                    ' the load stops and the form is reset to a new skin.
                     lblTransparentColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.TransparentColor = lblTransparentColor.BackColor
 
@@ -756,8 +755,11 @@ Public Class frmMain
 
                 End If
             Catch ex1 As Exception
-                ' A short or malformed file stops loading here. aSkinOpened and currentSkin are
-                ' left as they were before the load.
+                ' A short or malformed file stops loading here. The user is told, and the form and
+                ' currentSkin are reset to a new skin so that no half-loaded skin is left.
+                MsgBox("فایل پوسته معتبر نیست.", MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight)
+                IntializeVars()
+                SetSkinColor()
                 Exit Sub
             End Try
         Finally
