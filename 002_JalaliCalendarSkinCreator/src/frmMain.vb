@@ -551,9 +551,9 @@ Public Class frmMain
         ' This guards against the file being removed after the dialog closed.
         If Not My.Computer.FileSystem.FileExists(OpenFileDialog1.FileName) Then Exit Sub
 
-        Dim x As Microsoft.VisualBasic.FileIO.TextFieldParser
+        Dim MyReader As Microsoft.VisualBasic.FileIO.TextFieldParser
 
-        x = New Microsoft.VisualBasic.FileIO.TextFieldParser(OpenFileDialog1.FileName)
+        MyReader = New Microsoft.VisualBasic.FileIO.TextFieldParser(OpenFileDialog1.FileName)
 
         Dim currentRow As String()
         Dim currentfield As Integer
@@ -561,14 +561,14 @@ Public Class frmMain
         Dim Datapath As String
 
         Try
-            x.TextFieldType = FileIO.FieldType.Delimited
+            MyReader.TextFieldType = FileIO.FieldType.Delimited
             ' Each line is split on "|", and only the first field is used. Text after a "|" on a
             ' line is dropped.
-            x.SetDelimiters("|")
+            MyReader.SetDelimiters("|")
 
             Try
 
-                currentRow = x.ReadFields()
+                currentRow = MyReader.ReadFields()
                 skinOpened.VersionNumber = currentRow(0)
                 ' Only a file whose first line equals this build's Major.Minor.Build is loaded.
                 ' Any other version leaves the form unchanged.
@@ -598,26 +598,26 @@ Public Class frmMain
                     panelBody.BackgroundImage = Nothing
                     panelFooter.BackgroundImage = Nothing
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     txtFarsiSkinName.Text = currentRow(0)
                     skinOpened.FaName = currentRow(0)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     txtEnSkinName.Text = currentRow(0)
                     skinOpened.EnName = currentRow(0)
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     txtCreatorName.Text = currentRow(0)
                     skinOpened.CreatorName = currentRow(0)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     txtCreatorURL.Text = currentRow(0)
                     skinOpened.CreatorURL = currentRow(0)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     chkTransparent.Checked = IIf(currentRow(0) = "Transparent", True, False)
                     skinOpened.Transparent = chkTransparent.Checked
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
 
                     SplitedValues = Split(currentRow(0), ",")
                     ' The split strings are converted to numbers implicitly. A part outside 0 to
@@ -626,10 +626,10 @@ Public Class frmMain
                     lblTransparentColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.TransparentColor = lblTransparentColor.BackColor
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     skinOpened.hasTitleImage = IIf(currentRow(0) = "TitleImage", True, False)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     currentfield = CInt(currentRow(0))
                     ' This keeps the index within the five combo items None, Tile, Center, Stretch
                     ' and Zoom, which are ImageLayout values 0 to 4 in the same order. For
@@ -640,47 +640,47 @@ Public Class frmMain
                     skinOpened.TitleImageLayout = currentfield
 
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     SplitedValues = Split(currentRow(0), ",")
                     lblTitleColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.TitleFontColor = lblTitleColor.BackColor
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     SplitedValues = Split(currentRow(0), ",")
                     lblTitleBackColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.TiTleBackColor = lblTitleBackColor.BackColor
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     skinOpened.hasBodyImage = IIf(currentRow(0) = "BodyImage", True, False)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     currentfield = CInt(currentRow(0))
                     currentfield = CInt(IIf((currentfield < 0) Or (currentfield > 4), 0, currentfield))
                     panelBody.BackgroundImageLayout = currentfield
                     cmbBodyImageLayout.SelectedIndex = currentfield
                     skinOpened.BodyImageLayout = currentfield
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     SplitedValues = Split(currentRow(0), ",")
                     lblBodyColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.BodyFontColor = lblBodyColor.BackColor
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     SplitedValues = Split(currentRow(0), ",")
                     lblBodyBackColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.BodyBackColor = lblBodyBackColor.BackColor
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     skinOpened.hasFooterImage = IIf(currentRow(0) = "FooterImage", True, False)
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     currentfield = CInt(currentRow(0))
                     currentfield = CInt(IIf((currentfield < 0) Or (currentfield > 4), 0, currentfield))
                     panelFooter.BackgroundImageLayout = currentfield
                     cmbFooterImageLayout.SelectedIndex = currentfield
                     skinOpened.FooterImageLayout = currentfield
 
-                    currentRow = x.ReadFields()
+                    currentRow = MyReader.ReadFields()
                     SplitedValues = Split(currentRow(0), ",")
                     lblFooterBackColor.BackColor = Color.FromArgb(SplitedValues(0), SplitedValues(1), SplitedValues(2), SplitedValues(3))
                     skinOpened.FooterBackColor = lblFooterBackColor.BackColor
@@ -764,7 +764,7 @@ Public Class frmMain
             End Try
         Finally
             ' Disposing the parser closes the .jcs file whether or not loading succeeded.
-            If Not (x Is Nothing) Then x.Dispose()
+            If Not (MyReader Is Nothing) Then MyReader.Dispose()
         End Try
 
     End Sub
