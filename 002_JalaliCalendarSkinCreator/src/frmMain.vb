@@ -634,7 +634,7 @@ Public Class frmMain
                     ' This keeps the index within the five combo items None, Tile, Center, Stretch
                     ' and Zoom, which are ImageLayout values 0 to 4 in the same order. For
                     ' example, a stored 7 becomes 0, None.
-                    currentfield = CInt(IIf((currentfield < 0) Or (currentfield > 4), 0, currentfield))
+                    currentfield = CInt(IIf((currentfield < ImageLayout.None) Or (currentfield > ImageLayout.Zoom), ImageLayout.None, currentfield))
                     panelHeader.BackgroundImageLayout = currentfield
                     cmbTitleImageLayout.SelectedIndex = currentfield
                     skinOpened.TitleImageLayout = currentfield
@@ -655,7 +655,7 @@ Public Class frmMain
 
                     currentRow = MyReader.ReadFields()
                     currentfield = CInt(currentRow(0))
-                    currentfield = CInt(IIf((currentfield < 0) Or (currentfield > 4), 0, currentfield))
+                    currentfield = CInt(IIf((currentfield < ImageLayout.None) Or (currentfield > ImageLayout.Zoom), ImageLayout.None, currentfield))
                     panelBody.BackgroundImageLayout = currentfield
                     cmbBodyImageLayout.SelectedIndex = currentfield
                     skinOpened.BodyImageLayout = currentfield
@@ -675,7 +675,7 @@ Public Class frmMain
 
                     currentRow = MyReader.ReadFields()
                     currentfield = CInt(currentRow(0))
-                    currentfield = CInt(IIf((currentfield < 0) Or (currentfield > 4), 0, currentfield))
+                    currentfield = CInt(IIf((currentfield < ImageLayout.None) Or (currentfield > ImageLayout.Zoom), ImageLayout.None, currentfield))
                     panelFooter.BackgroundImageLayout = currentfield
                     cmbFooterImageLayout.SelectedIndex = currentfield
                     skinOpened.FooterImageLayout = currentfield
